@@ -113,6 +113,7 @@ Partial Class ChoixMenu
         '
         'EspañolToolStripMenuItem
         '
+        Me.EspañolToolStripMenuItem.CheckOnClick = True
         Me.EspañolToolStripMenuItem.Name = "EspañolToolStripMenuItem"
         Me.EspañolToolStripMenuItem.Size = New System.Drawing.Size(180, 22)
         Me.EspañolToolStripMenuItem.Text = "Español"
@@ -217,6 +218,7 @@ Partial Class ChoixMenu
         '
         'ItalianoToolStripMenuItem
         '
+        Me.ItalianoToolStripMenuItem.CheckOnClick = True
         Me.ItalianoToolStripMenuItem.Name = "ItalianoToolStripMenuItem"
         Me.ItalianoToolStripMenuItem.Size = New System.Drawing.Size(180, 22)
         Me.ItalianoToolStripMenuItem.Text = "Italiano"
