@@ -532,12 +532,12 @@ Public Class LentilleTest
         If Math.Abs(CylResultant) < 0.5 Then
             Label12.Text = TabTexte(24, Langue)
             Label13.Text = TabTexte(15, Langue)
-            Label14.Text = Signe & SphTest.ToString("#0.00")
+            Label14.Text = SphTest.ToString("+#0.00;-#0.00;0.00")
         Else
             Label12.Text = TabTexte(36, Langue)
             Label13.Text = TabTexte(15, Langue) & "              " & TabTexte(16, Langue) & "              " &
                            TabTexte(17, Langue)
-            Label14.Text = Signe & SphTest.ToString("#0.00") & "      " & CylTest.ToString("0.00") & "      " & _
+            Label14.Text = SphTest.ToString("+#0.00;-#0.00;0.00") & "      " & CylTest.ToString("0.00") & "      " & _
                     AxeTest.ToString("0°")
         End If
     End Sub
@@ -584,12 +584,12 @@ Public Class LentilleTest
         If Math.Abs(CylResultant) < Math.Abs(TabRegles(2)) Then
             Label12.Text = TabTexte(34, Langue)
             Label13.Text = TabTexte(15, Langue)
-            Label14.Text = Signe & SphTest.ToString("#0.00")
+            Label14.Text = SphTest.ToString("+#0.00;-#0.00;0.00")
         Else
             Label12.Text = TabTexte(35, Langue)
             Label13.Text = TabTexte(15, Langue) & "              " & TabTexte(16, Langue) & "              " & _
                            TabTexte(17, Langue)
-            Label14.Text = Signe & SphTest.ToString("#0.00") & "      " & CylTest.ToString("0.00") & "      " & _
+            Label14.Text = SphTest.ToString("+#0.00;-#0.00;0.00") & "      " & CylTest.ToString("0.00") & "      " & _
                     AxeTest.ToString("0°")
         End If
     End Sub
