@@ -63,7 +63,7 @@ Module formules
         If (Nombre < 0) Then tmp = Nombre * -1
 
         y = Int(tmp / Multiple)
-        Reste = tmp Mod Multiple
+        Reste = tmp - y * Multiple
 
         If (Reste >= Multiple / 2) Then y = y + 1
 
