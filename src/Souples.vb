@@ -17,12 +17,13 @@ Public Class Souples
         ' Each principal meridian is brought from the spectacle plane to the cornea on its own.
         Dim SphLent As Single = calcDelta(Sph, Val(TextBox4.Text), 0)
         Dim CylLent As Single = calcDelta(Sph + Cyl, Val(TextBox4.Text), 0) - SphLent
+        Dim SphTexte As String = mRound(SphLent, ValArrondi).ToString("+#0.00;-#0.00;0.00")
         ' As in LentilleTest, below 0.50 D of cylinder only the sphere is shown.
         If Math.Abs(CylLent) < 0.5 Then
-            Label5.Text = TabTexte(24, Langue) & vbCrLf & mRound(SphLent, ValArrondi).ToString("+#0.00;-#0.00;0.00")
+            Label5.Text = TabTexte(24, Langue) & vbCrLf & SphTexte
         Else
-            Label5.Text = TabTexte(25, Langue) & vbCrLf & mRound(SphLent, ValArrondi).ToString("+#0.00;-#0.00;0.00") &
-                "      " & mRound(CylLent, ValArrondi).ToString("0.00") & "      " & Axe.ToString("0°")
+            Label5.Text = TabTexte(25, Langue) & vbCrLf & SphTexte & "      " &
+                mRound(CylLent, ValArrondi).ToString("0.00") & "      " & Axe.ToString("0°")
         End If
     End Sub
 
