@@ -28,7 +28,7 @@ Module formules
     End Function
     Public Function FNAJ(AA) As Single
         Dim MATHPI As Single = (180 / Math.PI)
-        Dim Valeur As Single = 90 - MATHPI
+        Dim Valeur As Single = 90 / MATHPI
 
         Return ((-Math.Atan(FNAB(AA)) + Valeur) * MATHPI)
     End Function

@@ -34,6 +34,12 @@ Public Class CalculsTests
     End Sub
 
     <Fact>
+    Public Sub FNAJDonneLArcCosinusEnDegres()
+        Assert.Equal(90.0F, FNAJ(0), 3)
+        Assert.Equal(60.0F, FNAJ(0.5), 3)
+    End Sub
+
+    <Fact>
     Public Sub PropositionLentille1SuitLesBandesDeToricite()
         Dim Test As New LentilleTest()
         Test.PropositionLentille1(7.8, 7.8, 0.4)
