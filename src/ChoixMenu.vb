@@ -272,9 +272,8 @@ Public Class ChoixMenu
 
         FileStreamW = Nothing
 
-        ' CreateNew throws IOException if MotTraduit2.csv already exists, so that temporary file
-        ' must be gone before each save.
-        FileStreamW = New FileStream("MotTraduit2.csv", FileMode.CreateNew)
+        ' Create overwrites a MotTraduit2.csv left by an interrupted save.
+        FileStreamW = New FileStream("MotTraduit2.csv", FileMode.Create)
         Using writer As StreamWriter = New StreamWriter(FileStreamW, System.Text.Encoding.Default)
             ' The first line holds the language number, which Form1_Load reads back into
             ' TabTexte(0, 0); the rows after it keep the order Load used to fill TabTexte.
