@@ -95,6 +95,7 @@ Public Class LentilleTest
                 TextBox1.Clear()
                 TextBox1.Select()
         End Select
+        Sph = Val(TextBox1.Text)
         ' Only positive values need a sign added; ToString already writes "-".
         If Sph > 0 Then
             Signe = "+"
@@ -105,7 +106,7 @@ Public Class LentilleTest
 
     Private Sub TextBox1_LostFocus(sender As Object, e As EventArgs) Handles TextBox1.LostFocus
         Sph = Val(TextBox1.Text)
-        TextBox1.Text = Signe & Sph.ToString("#0.00")
+        TextBox1.Text = Sph.ToString("+#0.00;-#0.00;0.00")
     End Sub
 
     Private Sub TextBox2_Validating(sender As Object, e As System.ComponentModel.CancelEventArgs) Handles TextBox2.Validating 'OK
@@ -121,6 +122,7 @@ Public Class LentilleTest
                 TextBox2.Select()
 
         End Select
+        Cyl = Val(TextBox2.Text)
     End Sub
 
     Private Sub TextBox2_LostFocus(sender As Object, e As EventArgs) Handles TextBox2.LostFocus
@@ -141,6 +143,7 @@ Public Class LentilleTest
                 TextBox3.Select()
 
         End Select
+        Axe = Val(TextBox3.Text)
     End Sub
 
     Private Sub TextBox3_LostFocus(sender As Object, e As EventArgs) Handles TextBox3.LostFocus
@@ -157,6 +160,7 @@ Public Class LentilleTest
                 TextBox4.Select()
 
         End Select
+        Delta = Val(TextBox4.Text)
     End Sub
 
     Private Sub TextBox4_LostFocus(sender As Object, e As EventArgs) Handles TextBox4.LostFocus
@@ -177,6 +181,7 @@ Public Class LentilleTest
             TextBox5.Clear()
             TextBox5.Select()
         End If
+        rK0 = Val(TextBox5.Text)
     End Sub
 
     Private Sub TextBox5_LostFocus(sender As Object, e As EventArgs) Handles TextBox5.LostFocus
@@ -196,6 +201,7 @@ Public Class LentilleTest
                 TextBox6.Clear()
                 TextBox6.Select()
         End Select
+        AxeK0 = Val(TextBox6.Text)
     End Sub
 
     Private Sub TextBox6_LostFocus(sender As Object, e As EventArgs) Handles TextBox6.LostFocus
@@ -215,6 +221,7 @@ Public Class LentilleTest
             TextBox7.Clear()
             TextBox7.Select()
         End If
+        rK02 = Val(TextBox7.Text)
     End Sub
 
     Private Sub TextBox7_LostFocus(sender As Object, e As EventArgs) Handles TextBox7.LostFocus
@@ -234,6 +241,7 @@ Public Class LentilleTest
             TextBox8.Clear()
             TextBox8.Select()
         End If
+        Ex = Val(TextBox8.Text)
     End Sub
 
     Private Sub TextBox8_LostFocus(sender As Object, e As EventArgs) Handles TextBox8.LostFocus
@@ -246,8 +254,8 @@ Public Class LentilleTest
         Dim NomMatiere As String = CType(ListBox1.SelectedItem, KeyValuePair(Of String, String)).Key
         Dim Nbase2 As String = CType(ListBox1.SelectedItem, KeyValuePair(Of String, String)).Value
         NomMatiere1 = NomMatiere
-        ' The string is converted to Single with the current culture's decimal separator.
-        Nbase = Nbase2
+        ' Val reads the stored period as the decimal point, whatever the culture.
+        Nbase = Val(Nbase2)
         Select Case ChoixTypeAdaptation
             Case 1 'Sphérique
                 CalcLentilleTestSph(Sph, Cyl, Axe, Delta, r0, r02, rK0, AxeK0, rK02, Ex, Nbase)
@@ -274,7 +282,7 @@ Public Class LentilleTest
         ListBox1.Visible = True
         Label10.Visible = True
         PropositionSelonChoix(rK0, rK02, Ex)
-        NumericUpDown2.Value = r02
+        NumericUpDown2.Value = Math.Max(r02, NumericUpDown2.Minimum)
         CalcLentilleTestTor(Sph, Cyl, Axe, Delta, r0, r02, rK0, AxeK0, rK02, Ex, Nbase)
     End Sub
 
@@ -330,6 +338,8 @@ Public Class LentilleTest
         rK0 = 0
         rK02 = 0
         Ex = 0
+        Delta = 0
+        AxeK0 = 0
         FlecheLentille = 0
         GroupBox3.Visible = False
         ' These assignments raise ValueChanged and recalculate with the current adaptation type.
@@ -356,7 +366,7 @@ Public Class LentilleTest
 
     Private Sub NumericUpDown3_ValueChanged(sender As Object, e As EventArgs) Handles NumericUpDown3.ValueChanged
         ELent = NumericUpDown3.Value
-        If FlecheLentille <> 0 Then
+        If FlecheLentille > 0 Then
             ' CalcFlecheR0 overwrites r0. Setting NumericUpDown1 below then recalculates the lens,
             ' which may set NumericUpDown3 again.
             CalcFlecheR0(FlecheLentille, ELent, r0)
@@ -386,7 +396,7 @@ Public Class LentilleTest
                 ELen = Ex + TabRegles(1)
             ' Moves r0 one third of the way toward the steeper radius. Example: 7.80 and 7.50 give
             ' 7.80 - 0.30/3 = 7.70.
-            Case 0.26 To TabRegles(0)
+            Case <= TabRegles(0)
                 TypeAdapt = 1 'Sphérique
                 r0 = rK0 - (rK0 - rK02) / 3
                 ELen = Ex + TabRegles(1)
@@ -430,11 +440,11 @@ Public Class LentilleTest
                         r0 = rK0
                         r02 = r0
                         ELent = Ex + TabRegles(1)
-                    Case > 0.26
+                    Case > 0.25
                         r0 = rK0 - (rK0 - rK02) / 3
                         ELent = Ex + TabRegles(1)
                 End Select
-                NumericUpDown1.Value = mRound(r0, 0.05)
+                NumericUpDown1.Value = Math.Max(mRound(r0, 0.05), NumericUpDown1.Minimum)
                 NumericUpDown2.Visible = False
                 FlecheLentille = FlecheAS(ELent, 9.5, r0)
             Case 2 'Toriques
@@ -450,15 +460,15 @@ Public Class LentilleTest
                         r02 = rK02
                         r02 = mRound(r02, 0.05)
                         ELent = Ex + TabRegles(1)
-                    Case > 0.26
+                    Case > 0.25
                         r0 = rK0
                         r02 = rK0 - (rK0 - rK02) * 0.66
                         r02 = mRound(r02, 0.05)
                         ELent = Ex + TabRegles(1)
                 End Select
-                NumericUpDown1.Value = r0
+                NumericUpDown1.Value = Math.Max(r0, NumericUpDown1.Minimum)
                 NumericUpDown2.Visible = True
-                NumericUpDown2.Value = r02
+                NumericUpDown2.Value = Math.Max(r02, NumericUpDown2.Minimum)
                 FlecheLentille = FlecheAS(ELent, 9.5, r0)
         End Select
     End Sub
@@ -511,9 +521,10 @@ Public Class LentilleTest
         End If
 
         ' Keeps the lens at the FlecheLentille value set by PropositionSelonChoix by recomputing
-        ' ELent whenever r0 changes. It is skipped while no proposal exists (FlecheLentille = 0).
+        ' ELent whenever r0 changes. It is skipped while no proposal exists (FlecheLentille = 0), or
+        ' while r0 is too small for the lens diameter to have a sagitta (NaN).
         If r0 <> 0 Then
-            If FlecheLentille <> 0 Then
+            If FlecheLentille > 0 Then
                 Dim FlecheR0 As Single
                 FlecheR0 = Fleche(r0, DiamLent) - FlecheLentille
                 ELent = CalculEX(r0, FlecheR0, 9.5)

@@ -28,12 +28,13 @@ Public Class Matieres
     Private Sub TextBox2_LostFocus(sender As Object, e As EventArgs) Handles TextBox2.LostFocus
         ' An empty box keeps the previous index.
         If TextBox2.Text <> "" Then
-            IndMat = TextBox2.Text.Replace(",", ".")
+            IndMat = Val(TextBox2.Text.Replace(",", "."))
         End If
     End Sub
 
 
     Private Sub ListBox1_Click(sender As Object, e As EventArgs) Handles ListBox1.Click
+        If ListBox1.SelectedItem Is Nothing Then Exit Sub
 
         Dim Cle As String = CType(ListBox1.SelectedItem, KeyValuePair(Of String, String)).Key
         Dim Valeur As String = CType(ListBox1.SelectedItem, KeyValuePair(Of String, String)).Value
@@ -42,7 +43,7 @@ Public Class Matieres
         TextBox2.Text = Valeur.ToString
 
         ' Clicking a material also makes its index the reference index.
-        IndiceRef = Valeur
+        IndiceRef = Val(Valeur)
 
 
     End Sub
@@ -75,6 +76,7 @@ Public Class Matieres
 
     Private Sub Button2_Click(sender As Object, e As EventArgs) Handles Button2.Click     'Modifier
         'Recuperer cle et valeur du ListBox1 pour les remplacer par Textbox1.text et Textbox2 auparavant modifiés.
+        If ListBox1.SelectedItem Is Nothing Then Exit Sub
 
         Dim Cle As String = CType(ListBox1.SelectedItem, KeyValuePair(Of String, String)).Key
         Dim Valeur As String = CType(ListBox1.SelectedItem, KeyValuePair(Of String, String)).Value
@@ -93,6 +95,7 @@ Public Class Matieres
     End Sub
 
     Private Sub Button3_Click(sender As Object, e As EventArgs) Handles Button3.Click     'Supprimer
+        If ListBox1.SelectedItem Is Nothing Then Exit Sub
         Dim Cle As String = CType(ListBox1.SelectedItem, KeyValuePair(Of String, String)).Key
 
         Dim rep = MsgBox("Voulez-vous vraiment supprimer cette matière?", vbOKCancel)

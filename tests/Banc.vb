@@ -13,6 +13,8 @@ Public MustInherit Class Banc
     Private ReadOnly Ancien As String = Environment.CurrentDirectory
     Protected ReadOnly Dossier As String = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())
     Protected ReadOnly Menu As New ChoixMenu()
+    Private ReadOnly Culture As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
+    Private WithEvents Reponse As New Timer With {.Interval = 100}
 
     Protected Sub New()
         Directory.CreateDirectory(Dossier)
@@ -47,9 +49,28 @@ Public MustInherit Class Banc
         Next
     End Sub
 
+    ''' <summary>Raises one of a control's events, as Windows would.</summary>
+    Protected Sub Declenche(Controle As Control, Evenement As String, Arguments As EventArgs)
+        GetType(Control).GetMethod("On" & Evenement, BindingFlags.NonPublic Or BindingFlags.Instance).
+            Invoke(Controle, {Arguments})
+    End Sub
+
+    ''' <summary>Answers the next message box with its default button.</summary>
+    Protected Sub Repond()
+        Reponse.Start()
+    End Sub
+
+    Private Sub Reponse_Tick(sender As Object, e As EventArgs) Handles Reponse.Tick
+        Reponse.Stop()
+        Application.OpenForms(Application.OpenForms.Count - 1).AcceptButton?.PerformClick()
+    End Sub
+
     Public Sub Dispose() Implements IDisposable.Dispose
+        Reponse.Dispose()
+        Threading.Thread.CurrentThread.CurrentCulture = Culture
+        ' Disposed, not closed: closing validates every box, and one left empty shows a message.
         For Each Fenetre In Application.OpenForms.Cast(Of Form).ToList()
-            Fenetre.Close()
+            Fenetre.Dispose()
         Next
         Menu.Dispose()
         Environment.CurrentDirectory = Ancien

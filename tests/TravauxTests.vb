@@ -122,6 +122,51 @@ Public Class TravauxTests
         Assert.Equal(7.25D, Fenetre.NumericUpDown2.Value)
         Assert.Equal("L1 R35", Fenetre.Label12.Text)
         Assert.Equal("+4.25      -3.50      90°", Fenetre.Label14.Text)
+        ' 7.02 - 6.76 comes out just under 0.26 in single precision and still takes the third band.
+        Tape(Fenetre, "+0.75", "-3.00", "180", "12", "7.02", "180", "6.76", "0.60")
+        Fenetre.ValidateChildren()
+        Fenetre.Button1.PerformClick()
+        Assert.True(Fenetre.RadioButton1.Checked)
+        Assert.Equal(6.95D, Fenetre.NumericUpDown1.Value)
+        Assert.Equal(0.75D, Fenetre.NumericUpDown3.Value)
+    End Sub
+
+    <Fact>
+    Public Sub LentilleTestGardeLaSaisieQuitteeALaSouris()
+        Dim Fenetre As LentilleTest = Ouvre("Button6_Click")
+        ' A mouse click raises LostFocus before Validating. A negative sphere typed after a
+        ' positive one keeps its own sign.
+        Tape(Fenetre, "+1", "-3.00", "180", "12", "7.80", "180", "7.30", "0.40")
+        For Each Saisie In {"+1", "-2"}
+            Fenetre.TextBox1.Text = Saisie
+            Declenche(Fenetre.TextBox1, "LostFocus", EventArgs.Empty)
+            Declenche(Fenetre.TextBox1, "Validating", New ComponentModel.CancelEventArgs())
+        Next
+        Assert.Equal("-2.00", Fenetre.TextBox1.Text)
+        Assert.Equal(-2.0F, Sph)
+        ' A value out of range is cleared and not kept.
+        Fenetre.TextBox4.Text = "30"
+        Declenche(Fenetre.TextBox4, "LostFocus", EventArgs.Empty)
+        Repond()
+        Declenche(Fenetre.TextBox4, "Validating", New ComponentModel.CancelEventArgs())
+        Assert.Equal("", Fenetre.TextBox4.Text)
+        Assert.Equal(0F, Fenetre.Delta)
+    End Sub
+
+    <Fact>
+    Public Sub LentilleTestEffaceTout()
+        Dim Fenetre As LentilleTest = Ouvre("Button6_Click")
+        Tape(Fenetre, "+0.75", "-3.00", "180", "12", "7.80", "10", "7.30", "0.40")
+        Fenetre.ValidateChildren()
+        Fenetre.Button3.PerformClick()
+        Assert.Equal(0F, Fenetre.Delta)
+        Assert.Equal(0F, Fenetre.AxeK0)
+        ' A proposal with no corneal radius takes the smallest back radius.
+        Fenetre.Button1.PerformClick()
+        Assert.True(Fenetre.RadioButton1.Checked)
+        Assert.Equal(4D, Fenetre.NumericUpDown1.Value)
+        Fenetre.RadioButton2.Checked = True
+        Assert.Equal(4D, Fenetre.NumericUpDown2.Value)
     End Sub
 
     <Fact>
@@ -140,19 +185,47 @@ Public Class TravauxTests
         Fenetre.TextBox2.Text = "1.53"
         Fenetre.Button2.PerformClick()
         Assert.Equal("1.53", TableauMat("Verre"))
-        ' The deletion asks first; the timer answers OK.
+        ' The deletion asks first.
         Fenetre.ListBox1.SelectedIndex = 0
-        Dim Reponse As New Timer With {.Interval = 100}
-        AddHandler Reponse.Tick, Sub()
-                                     Reponse.Stop()
-                                     Application.OpenForms(Application.OpenForms.Count - 1).AcceptButton.PerformClick()
-                                 End Sub
-        Reponse.Start()
+        Repond()
         Fenetre.Button3.PerformClick()
         Assert.Equal({"Verre"}, TableauMat.Keys)
         Fenetre.Button4.PerformClick()
         Assert.Equal({"Verre", "1.53"}, File.ReadAllLines(FichierMat))
         Assert.True(Fenetre.IsDisposed)
+    End Sub
+
+    <Fact>
+    Public Sub MatieresLitLaVirguleEtSupporteUneListeVide()
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("fr-FR")
+        Menu.MatièreToolStripMenuItem.PerformClick()
+        Dim Fenetre As Matieres = Application.OpenForms("Matieres")
+        ' A comma is read as the decimal point, and the period stored is read back, whatever the
+        ' culture.
+        Fenetre.TextBox1.Focus()
+        Fenetre.TextBox1.Text = "Verre"
+        Fenetre.TextBox2.Focus()
+        Fenetre.TextBox2.Text = "1,52"
+        Fenetre.Button1.Focus()
+        Fenetre.Button1.PerformClick()
+        Fenetre.ListBox1.SelectedIndex = 1
+        Declenche(Fenetre.ListBox1, "Click", EventArgs.Empty)
+        Assert.Equal(1.52F, IndiceRef)
+        Dim Test As LentilleTest = Ouvre("Button6_Click")
+        Assert.Equal(1.49F, Test.Nbase)
+    End Sub
+
+    <Fact>
+    Public Sub MatieresSansSelectionNeFaitRien()
+        TableauMat.Clear()
+        Menu.MatièreToolStripMenuItem.PerformClick()
+        Dim Fenetre As Matieres = Application.OpenForms("Matieres")
+        ' With an empty list nothing is selected to take, modify or delete.
+        Declenche(Fenetre.ListBox1, "Click", EventArgs.Empty)
+        Fenetre.Button2.PerformClick()
+        Repond()
+        Fenetre.Button3.PerformClick()
+        Assert.Empty(TableauMat)
     End Sub
 
 End Class
