@@ -24,7 +24,6 @@ Module Definitions
     Public Const SphMax As Integer = 6
     Public Const SphMin As Integer = -6
     Public Const CylMax As Integer = -3
-    Public Signe As String
     Public Langue As Byte
 
     ''' <summary>

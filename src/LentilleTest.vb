@@ -1,6 +1,6 @@
 ''' <summary>
-''' Proposes a rigid trial lens and shows the expected over-refraction. Sph, Cyl, Axe, r0, r02 and
-''' Signe are not declared here; the handlers share them as state outside the form.
+''' Proposes a rigid trial lens and shows the expected over-refraction. Sph, Cyl, Axe, r0 and r02
+''' are not declared here; the handlers share them as state outside the form.
 ''' </summary>
 Public Class LentilleTest
     Public Delta As Single
@@ -96,12 +96,6 @@ Public Class LentilleTest
                 TextBox1.Select()
         End Select
         Sph = Val(TextBox1.Text)
-        ' Only positive values need a sign added; ToString already writes "-".
-        If Sph > 0 Then
-            Signe = "+"
-        Else
-            Signe = ""
-        End If
     End Sub
 
     Private Sub TextBox1_LostFocus(sender As Object, e As EventArgs) Handles TextBox1.LostFocus
