@@ -1,7 +1,7 @@
 Imports System.IO
 Public Class ChoixMenu
 
-    Private Sub Form1_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub ChoixMenu_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Dim index, j, k As Integer
         Dim tab(), TabString() As String
         Dim NewStreamR, StreamR1, StreamR2 As StreamReader
@@ -264,7 +264,7 @@ Public Class ChoixMenu
     End Sub
     ''' <summary>
     ''' Saves the chosen language and the whole text table to MotTraduit5.csv, in the same encoding
-    ''' Form1_Load reads it with.
+    ''' ChoixMenu_Load reads it with.
     ''' </summary>
     Sub EcritCSV(NoLangue As Byte)
         Dim j As Integer
@@ -275,7 +275,7 @@ Public Class ChoixMenu
         ' Create overwrites a MotTraduit2.csv left by an interrupted save.
         FileStreamW = New FileStream("MotTraduit2.csv", FileMode.Create)
         Using writer As StreamWriter = New StreamWriter(FileStreamW, System.Text.Encoding.Default)
-            ' The first line holds the language number, which Form1_Load reads back into
+            ' The first line holds the language number, which ChoixMenu_Load reads back into
             ' TabTexte(0, 0); the rows after it keep the order Load used to fill TabTexte.
             writer.WriteLine(NoLangue)
             ' UBound gives the upper bound of the first dimension, so every row up to it is
@@ -297,7 +297,7 @@ Public Class ChoixMenu
         Dim maintenant As Date = Date.Now
 
         ' Compares against the local clock; past the limit the message is shown and End stops the
-        ' process, so no later line of Form1_Load runs.
+        ' process, so no later line of ChoixMenu_Load runs.
         If maintenant > limite Then
             MsgBox("Temps d''essai terminé. Contactez www.braribex.example pour une licence")
             End

@@ -40,7 +40,7 @@ Public Class LentilleTest
         ChoixMenu.Show()
     End Sub
 
-    Private Sub Form6_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub LentilleTest_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         FenetreOuverte = 6
         GroupBox3.Visible = False
         Me.Text = TabTexte(7, Langue) & ": " & TabTexte(8, Langue)
