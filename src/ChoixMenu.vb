@@ -8,12 +8,12 @@ Public Class ChoixMenu
 
         ' ReadAllLines only sizes TabString to the line count; the loop below fills it again from
         ' NewStreamR.
-        TabString = File.ReadAllLines("Matiere.dat")
-        NewStreamR = New StreamReader("Matiere.dat")
-        StreamR1 = New StreamReader("Regles.txt")
+        TabString = File.ReadAllLines(FichierMat)
+        NewStreamR = New StreamReader(FichierMat)
+        StreamR1 = New StreamReader(FichierRegles)
 
 
-        StreamR2 = New StreamReader("MotTraduit5.csv", System.Text.Encoding.Default)
+        StreamR2 = New StreamReader(FichierTexte, System.Text.Encoding.Default)
         ' Droit can end the program here, before the translation, material and rule tables are
         ' filled.
         Call Droit()
@@ -273,7 +273,7 @@ Public Class ChoixMenu
         FileStreamW = Nothing
 
         ' Create overwrites a MotTraduit2.csv left by an interrupted save.
-        FileStreamW = New FileStream("MotTraduit2.csv", FileMode.Create)
+        FileStreamW = New FileStream(FichierTexte2, FileMode.Create)
         Using writer As StreamWriter = New StreamWriter(FileStreamW, System.Text.Encoding.Default)
             ' The first line holds the language number, which ChoixMenu_Load reads back into
             ' TabTexte(0, 0); the rows after it keep the order Load used to fill TabTexte.
@@ -288,8 +288,8 @@ Public Class ChoixMenu
         FileStreamW.Close()
         ' The old file is deleted and the temporary one renamed only after the whole table has
         ' been written, so MotTraduit5.csv is swapped in one step.
-        My.Computer.FileSystem.DeleteFile("MotTraduit5.csv")
-        My.Computer.FileSystem.RenameFile("MotTraduit2.csv", "MotTraduit5.csv")
+        My.Computer.FileSystem.DeleteFile(FichierTexte)
+        My.Computer.FileSystem.RenameFile(FichierTexte2, FichierTexte)
     End Sub
 
     Private Sub Droit()

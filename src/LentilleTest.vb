@@ -84,14 +84,14 @@ Public Class LentilleTest
         ' gives 7 and "90°" gives 90.
         Sph = Val(TextBox1.Text)
         Select Case Sph
-            Case > 6
+            Case > SphMax
                 ' e.Cancel is never set, so focus still moves. The box is cleared, and Val of the
                 ' empty text makes the value 0.
-                MsgBox("Sphère: valeur maximale " & (6).ToString & " dpt.", MsgBoxStyle.Exclamation, "Erreur")
+                MsgBox("Sphère: valeur maximale " & SphMax.ToString & " dpt.", MsgBoxStyle.Exclamation, "Erreur")
                 TextBox1.Clear()
                 TextBox1.Select()
-            Case < -6
-                MsgBox("Sphère: valeur minimale" & (-6).ToString & " dpt.", MsgBoxStyle.Exclamation, "Erreur")
+            Case < SphMin
+                MsgBox("Sphère: valeur minimale" & SphMin.ToString & " dpt.", MsgBoxStyle.Exclamation, "Erreur")
                 TextBox1.Clear()
                 TextBox1.Select()
         End Select
@@ -106,8 +106,8 @@ Public Class LentilleTest
     Private Sub TextBox2_Validating(sender As Object, e As System.ComponentModel.CancelEventArgs) Handles TextBox2.Validating 'OK
         Cyl = Val(TextBox2.Text)
         Select Case Cyl
-            Case < -3
-                MsgBox("Maximum " & (-3).ToString & " dpt.", MsgBoxStyle.Exclamation, "Erreur")
+            Case < CylMax
+                MsgBox("Maximum " & CylMax.ToString & " dpt.", MsgBoxStyle.Exclamation, "Erreur")
                 TextBox2.Clear()
                 TextBox2.Select()
             Case > 0
@@ -440,7 +440,7 @@ Public Class LentilleTest
                 End Select
                 NumericUpDown1.Value = Math.Max(mRound(r0, 0.05), NumericUpDown1.Minimum)
                 NumericUpDown2.Visible = False
-                FlecheLentille = FlecheAS(ELent, 9.5, r0)
+                FlecheLentille = FlecheAS(ELent, DiamLent, r0)
             Case 2 'Toriques
                 Dim Difference2 As Single
                 Difference2 = rK0 - rK02
@@ -463,7 +463,7 @@ Public Class LentilleTest
                 NumericUpDown1.Value = Math.Max(r0, NumericUpDown1.Minimum)
                 NumericUpDown2.Visible = True
                 NumericUpDown2.Value = Math.Max(r02, NumericUpDown2.Minimum)
-                FlecheLentille = FlecheAS(ELent, 9.5, r0)
+                FlecheLentille = FlecheAS(ELent, DiamLent, r0)
         End Select
     End Sub
 
@@ -471,7 +471,7 @@ Public Class LentilleTest
         Dim FlecheR0 As Single
         If r0 <> 0 Then
             FlecheR0 = Fleche(r0, DiamLent) - FlecheTheorique
-            Elent = CalculEX(r0, FlecheR0, 9.5)
+            Elent = CalculEX(r0, FlecheR0, DiamLent)
             NumericUpDown3.Value = mRound(Elent, 0.05)
         End If
     End Sub
@@ -486,7 +486,7 @@ Public Class LentilleTest
         Dim FE2 As Single
         Dim FB As Single
         Dim r0Puis As Single
-        FE2 = FlecheAS(E, 9.5, r0Base)
+        FE2 = FlecheAS(E, DiamLent, r0Base)
         Dim Delta As Single = FBase - FE2
         FB = Fleche(r0, Diam)
         r0Puis = CalculBCE(Diam, FB + Delta)
@@ -502,8 +502,8 @@ Public Class LentilleTest
         Dim CylA As Single = calcDelta((Sph + Cyl), Delta, 0) - SphA
         ' Tear-lens power per meridian with index 1.336. A spherical lens has the same back radius
         ' r0 in both meridians, so only the corneal radius changes.
-        Dim pA1 As Single = LentLarmes(r0, rK0, 1.336)
-        Dim pA2 As Single = -LentLarmes(r0, rK02, 1.336)
+        Dim pA1 As Single = LentLarmes(r0, rK0, NLarmes)
+        Dim pA2 As Single = -LentLarmes(r0, rK02, NLarmes)
         Dim pA12 As Single = pA1 + pA2
         ' The difference between the two meridians is passed as a cylinder at AxeK0 with no sphere
         ' of its own.
@@ -521,7 +521,7 @@ Public Class LentilleTest
             If FlecheLentille > 0 Then
                 Dim FlecheR0 As Single
                 FlecheR0 = Fleche(r0, DiamLent) - FlecheLentille
-                ELent = CalculEX(r0, FlecheR0, 9.5)
+                ELent = CalculEX(r0, FlecheR0, DiamLent)
                 NumericUpDown3.Value = mRound(ELent, 0.05)
             End If
         End If
@@ -552,8 +552,8 @@ Public Class LentilleTest
                                    Nbase As Single)
         Dim SphA As Single = calcDelta(Sph, Delta, 0) 'Conversion du Sph en Sph' vue sans Delta.
         Dim CylA As Single = calcDelta((Sph + Cyl), Delta, 0) - SphA
-        Dim pA1 As Single = LentLarmes(r0, rK0, 1.336)
-        Dim pA2 As Single = -LentLarmes(r02, rK02, 1.336)
+        Dim pA1 As Single = LentLarmes(r0, rK0, NLarmes)
+        Dim pA2 As Single = -LentLarmes(r02, rK02, NLarmes)
         Dim pA12 As Single = pA1 + pA2
 
         ' Back-surface toricity in dioptres, with the radii in mm, hence the factor 1000. Example:
