@@ -75,7 +75,7 @@ Public Class ChoixMenu
         ' number with a period as decimal separator and gives 0 for text with none.
         Do
             reponse = StreamR1.ReadLine
-            TabRegles(index) = CSng(Val(reponse))
+            TabRegles(index) = Val(reponse)
             index += 1
         Loop While index <= 2
         StreamR1.Close()
@@ -269,8 +269,6 @@ Public Class ChoixMenu
     Sub EcritCSV(NoLangue As Byte)
         Dim j As Integer
         Dim FileStreamW As FileStream
-
-        FileStreamW = Nothing
 
         ' Create overwrites a MotTraduit2.csv left by an interrupted save.
         FileStreamW = New FileStream(FichierTexte2, FileMode.Create)

@@ -245,11 +245,9 @@ Public Class LentilleTest
 
     Private Sub ListBox1_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ListBox1.SelectedIndexChanged
         ' TableauMat must hold KeyValuePair(Of String, String) items, or this cast throws.
-        Dim NomMatiere As String = CType(ListBox1.SelectedItem, KeyValuePair(Of String, String)).Key
-        Dim Nbase2 As String = CType(ListBox1.SelectedItem, KeyValuePair(Of String, String)).Value
-        NomMatiere1 = NomMatiere
+        NomMatiere1 = CType(ListBox1.SelectedItem, KeyValuePair(Of String, String)).Key
         ' Val reads the stored period as the decimal point, whatever the culture.
-        Nbase = Val(Nbase2)
+        Nbase = Val(CType(ListBox1.SelectedItem, KeyValuePair(Of String, String)).Value)
         Select Case ChoixTypeAdaptation
             Case 1 'Sphérique
                 CalcLentilleTestSph(Sph, Cyl, Axe, Delta, r0, r02, rK0, AxeK0, rK02, Ex, Nbase)
@@ -442,9 +440,8 @@ Public Class LentilleTest
                 NumericUpDown2.Visible = False
                 FlecheLentille = FlecheAS(ELent, DiamLent, r0)
             Case 2 'Toriques
-                Dim Difference2 As Single
-                Difference2 = rK0 - rK02
-                Select Case Difference2
+                Difference = rK0 - rK02
+                Select Case Difference
                     Case < 0.05
                         r0 = rK0 + 0.1
                         r02 = r0
@@ -485,12 +482,10 @@ Public Class LentilleTest
         Dim Diam As Single = 8.5
         Dim FE2 As Single
         Dim FB As Single
-        Dim r0Puis As Single
         FE2 = FlecheAS(E, DiamLent, r0Base)
         Dim Delta As Single = FBase - FE2
         FB = Fleche(r0, Diam)
-        r0Puis = CalculBCE(Diam, FB + Delta)
-        r0 = r0Puis
+        r0 = CalculBCE(Diam, FB + Delta)
     End Sub
 
     Public Sub CalcLentilleTestSph(Sph As Single, Cyl As Single, Axe As Single, Delta As Single, r0 As Single,
@@ -508,11 +503,7 @@ Public Class LentilleTest
         ' The difference between the two meridians is passed as a cylinder at AxeK0 with no sphere
         ' of its own.
         CalcSurRef(SphA, CylA, Axe, 0, pA12, AxeK0)
-        Dim CylRslt As Single = CylResultant
         Dim SphRslt As Single = SphResultante - pA1
-        If CylRslt > 0 Then
-            CylRslt = CylRslt * (-1)
-        End If
 
         ' Keeps the lens at the FlecheLentille value set by PropositionSelonChoix by recomputing
         ' ELent whenever r0 changes. It is skipped while no proposal exists (FlecheLentille = 0), or

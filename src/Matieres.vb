@@ -40,7 +40,7 @@ Public Class Matieres
         Dim Valeur As String = CType(ListBox1.SelectedItem, KeyValuePair(Of String, String)).Value
 
         TextBox1.Text = Cle
-        TextBox2.Text = Valeur.ToString
+        TextBox2.Text = Valeur
 
         ' Clicking a material also makes its index the reference index.
         IndiceRef = Val(Valeur)

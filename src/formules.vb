@@ -53,7 +53,7 @@ Module formules
 
     Public Function mRound(Nombre As Single, Multiple As Single) As Single
 
-        Dim Reste, SignVal, y, tmp As Single
+        Dim Reste, y, tmp As Single
 
         If Multiple = 0 Then Multiple = 0.01
 
@@ -125,8 +125,7 @@ Module formules
         Dim Bi As Single = 0
 
         If (Diametre / 2 < r0) Then
-            Dim AAFR As Single = (Fleche(r0, Diametre))
-            Bi = AAFR - AAE
+            Bi = Fleche(r0, Diametre) - AAE
         End If
 
         Return Bi
@@ -135,11 +134,9 @@ Module formules
 
     Public Function CalculBCE(Diam As Single, F As Single) As Single
 
-        Dim BC As Single
         ' Inverse of Fleche, giving the radius from chord Diam and sag F: 9 mm with 1.429 gives
         ' 7.80. F = 0 divides by zero.
-        BC = ((((Diam / 2) ^ 2) + (F ^ 2)) / (2 * F))
-        Return BC
+        Return ((((Diam / 2) ^ 2) + (F ^ 2)) / (2 * F))
 
     End Function
 
