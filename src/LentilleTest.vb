@@ -9,7 +9,7 @@ Public Class LentilleTest
     Public AxeK0 As Single
     Public Ex As Single
     Public ELent As Single
-    Public NomMatiere1 As String
+    Public NomMatiere As String
     Public Nbase As Single
     Public TypeAdapt As Byte
     Public ChoixTypeAdaptation As Byte
@@ -245,7 +245,7 @@ Public Class LentilleTest
 
     Private Sub ListBox1_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ListBox1.SelectedIndexChanged
         ' TableauMat must hold KeyValuePair(Of String, String) items, or this cast throws.
-        NomMatiere1 = CType(ListBox1.SelectedItem, KeyValuePair(Of String, String)).Key
+        NomMatiere = CType(ListBox1.SelectedItem, KeyValuePair(Of String, String)).Key
         ' Val reads the stored period as the decimal point, whatever the culture.
         Nbase = Val(CType(ListBox1.SelectedItem, KeyValuePair(Of String, String)).Value)
         Select Case ChoixTypeAdaptation
@@ -483,9 +483,9 @@ Public Class LentilleTest
         Dim FE2 As Single
         Dim FB As Single
         FE2 = FlecheAS(E, DiamLent, r0Base)
-        Dim Delta As Single = FBase - FE2
+        Dim EcartFleche As Single = FBase - FE2
         FB = Fleche(r0, Diam)
-        r0 = CalculBCE(Diam, FB + Delta)
+        r0 = CalculBCE(Diam, FB + EcartFleche)
     End Sub
 
     Public Sub CalcLentilleTestSph(Sph As Single, Cyl As Single, Axe As Single, Delta As Single, r0 As Single,
@@ -610,39 +610,39 @@ Public Class LentilleTest
 
         ' Doubling the axis makes 0° and 180° the same vector. Halving it again at the end brings
         ' the axis back into 0..180.
-        Dim dblAxeDegré As Single = 2 * axeB
-        Dim dblAxeCylRefra As Single = 2 * axeSR
-        Dim dblx1 As Single = -cylB * SinAngle(dblAxeDegré) - cylSR * SinAngle(dblAxeCylRefra)
-        Dim dblz1 As Single = -cylB * CosAngle(dblAxeDegré) - cylSR * CosAngle(dblAxeCylRefra)
-        Dim dbltotalCyl As Single = Math.Sqrt(dblx1 ^ 2 + dblz1 ^ 2)
-        Dim dblangle As Single
-        Dim dbltotalAxe As Single
-        If dblz1 <> 0 Then
-            dblangle = AngleTan(dblx1 / dblz1)
+        Dim AxeDegré As Single = 2 * axeB
+        Dim AxeCylRefra As Single = 2 * axeSR
+        Dim x1 As Single = -cylB * SinAngle(AxeDegré) - cylSR * SinAngle(AxeCylRefra)
+        Dim z1 As Single = -cylB * CosAngle(AxeDegré) - cylSR * CosAngle(AxeCylRefra)
+        Dim totalCyl As Single = Math.Sqrt(x1 ^ 2 + z1 ^ 2)
+        Dim angle As Single
+        Dim totalAxe As Single
+        If z1 <> 0 Then
+            angle = AngleTan(x1 / z1)
         Else
-            dblangle = 0
+            angle = 0
         End If
         ' x/z alone loses the quadrant, so the sign of z decides whether 360 or 180 is added
         ' before halving.
-        If dblz1 >= 0 Then
-            dblangle = 360 + dblangle
+        If z1 >= 0 Then
+            angle = 360 + angle
         End If
-        If dblangle >= 360 Then
-            dblangle = dblangle - 360
+        If angle >= 360 Then
+            angle = angle - 360
         End If
-        If dblz1 < 0 Then
-            dblangle = 180 + dblangle
+        If z1 < 0 Then
+            angle = 180 + angle
         End If
-        dbltotalAxe = dblangle / 2
+        totalAxe = angle / 2
         ' The magnitude is always positive; negating it gives the result in minus-cylinder form.
-        dbltotalCyl = -dbltotalCyl
-        Dim dblTotalSP As Single
+        totalCyl = -totalCyl
+        Dim totalSP As Single
         ' Half the change in cylinder goes into the sphere, so the spherical equivalent of the two
         ' inputs is kept.
-        dblTotalSP = (cylB + cylSR - dbltotalCyl) / 2
-        dblTotalSP = dblTotalSP + sphB + sphSR
-        SphResultante = dblTotalSP
-        CylResultant = dbltotalCyl
-        AxeResultant = dbltotalAxe
+        totalSP = (cylB + cylSR - totalCyl) / 2
+        totalSP = totalSP + sphB + sphSR
+        SphResultante = totalSP
+        CylResultant = totalCyl
+        AxeResultant = totalAxe
     End Sub
 End Class

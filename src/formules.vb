@@ -27,10 +27,10 @@ Module formules
         Return (90 - AngleSin(AA))
     End Function
     Public Function FNAJ(AA) As Single
-        Dim MATHPI As Single = (180 / Math.PI)
-        Dim Valeur As Single = 90 / MATHPI
+        Dim DegresParRadian As Single = (180 / Math.PI)
+        Dim AngleDroit As Single = 90 / DegresParRadian
 
-        Return ((-Math.Atan(FNAB(AA)) + Valeur) * MATHPI)
+        Return ((-Math.Atan(FNAB(AA)) + AngleDroit) * DegresParRadian)
     End Function
 
     Public Function FNAI(AA) As Single
@@ -75,14 +75,14 @@ Module formules
 
     Public Function calcDelta(ByVal S As Single, ByVal d1 As Single, ByVal d2 As Single) As Single
 
-        Dim Val1 As Single = d1 - d2
+        Dim Ecart As Single = d1 - d2
 
-        If (Val1 > 0) Then
-            ' Both branches equal 1/(1/S − Val1/1000), with distances in mm; S = −5 and 12 mm give
+        If (Ecart > 0) Then
+            ' Both branches equal 1/(1/S − Ecart/1000), with distances in mm; S = −5 and 12 mm give
             ' −4.72.
-            Return 1 / (1 / S - Val1 / 1000)
+            Return 1 / (1 / S - Ecart / 1000)
         Else
-            Return 1 / (1 / S + Math.Abs(Val1) / 1000)
+            Return 1 / (1 / S + Math.Abs(Ecart) / 1000)
         End If
 
     End Function
@@ -110,10 +110,10 @@ Module formules
     Public Function CalculEX(r0 As Single, BI As Single, Diametre As Single) As Single
 
         Dim Fx As Single = Fleche(r0, Diametre) - BI
-        Dim doublex1 As Single = ((Diametre / 2) ^ 2) - (2 * r0 * Fx)
+        Dim Numerateur As Single = ((Diametre / 2) ^ 2) - (2 * r0 * Fx)
         ' Solves the conic y² = 2·r0·z − (1−e²)·z² for e², with Fx as the aspheric sag; a negative
         ' e² returns 0.
-        Dim Ex As Single = CSng(doublex1 / (Fx ^ 2)) + 1
+        Dim Ex As Single = CSng(Numerateur / (Fx ^ 2)) + 1
 
         If Ex <= 0 Then Return 0 Else Return Math.Sqrt(Ex)
 
@@ -121,11 +121,11 @@ Module formules
 
     Public Function CalculBI(r0 As Single, E As Single, Diametre As Single) As Single
 
-        Dim AAE As Single = FlecheAS(E, Diametre, r0)
+        Dim FlecheAsph As Single = FlecheAS(E, Diametre, r0)
         Dim Bi As Single = 0
 
         If (Diametre / 2 < r0) Then
-            Bi = Fleche(r0, Diametre) - AAE
+            Bi = Fleche(r0, Diametre) - FlecheAsph
         End If
 
         Return Bi
