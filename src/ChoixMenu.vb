@@ -4,20 +4,19 @@ Public Class ChoixMenu
     Private Sub ChoixMenu_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Dim index, j, k As Integer
         Dim tab(), TabString() As String
-        Dim NewStreamR, StreamR1, StreamR2 As StreamReader
+        Dim LecteurMat, LecteurRegles, LecteurTexte As StreamReader
 
-        ' ReadAllLines only sizes TabString to the line count; the loop below fills it again from
-        ' NewStreamR.
+        ' ReadAllLines only sizes TabString to the line count; the loop below fills it again from LecteurMat.
         TabString = File.ReadAllLines(FichierMat)
-        NewStreamR = New StreamReader(FichierMat)
-        StreamR1 = New StreamReader(FichierRegles)
+        LecteurMat = New StreamReader(FichierMat)
+        LecteurRegles = New StreamReader(FichierRegles)
 
 
-        StreamR2 = New StreamReader(FichierTexte, System.Text.Encoding.Default)
+        LecteurTexte = New StreamReader(FichierTexte, System.Text.Encoding.Default)
         ' Droit can end the program here, before the translation, material and rule tables are
         ' filled.
         Call Droit()
-        Dim line As String = StreamR2.ReadLine
+        Dim line As String = LecteurTexte.ReadLine
         tab = line.Split(";")
         TabTexte(0, 0) = tab(0)
         ' CByte throws on text that is not a whole number from 0 to 255; a value outside 1 to 5
@@ -39,24 +38,24 @@ Public Class ChoixMenu
 
         ' Row 0 holds only the language number, so translation rows start at index 1; column
         ' Langue of a row is the text in that language.
-        Do Until StreamR2.Peek = -1
+        Do Until LecteurTexte.Peek = -1
             index += 1
-            line = StreamR2.ReadLine
+            line = LecteurTexte.ReadLine
             tab = line.Split(";")
             For j = 0 To tab.Length - 1
                 TabTexte(index, j) = tab(j)
             Next
         Loop
 
-        StreamR2.Close()
+        LecteurTexte.Close()
 
         index = -1
-        Do Until NewStreamR.Peek = -1
+        Do Until LecteurMat.Peek = -1
             index += 1
-            TabString(index) = NewStreamR.ReadLine()
+            TabString(index) = LecteurMat.ReadLine()
         Loop
 
-        NewStreamR.Close()
+        LecteurMat.Close()
 
         ' Matiere.dat holds pairs of lines, a name then its value. With six lines index is 5 and k
         ' takes 0, 2, 4; with an odd count the last line is skipped, and an empty file leaves
@@ -74,11 +73,11 @@ Public Class ChoixMenu
         ' Exactly three lines are read into TabRegles(0) to TabRegles(2); Val reads the leading
         ' number with a period as decimal separator and gives 0 for text with none.
         Do
-            reponse = StreamR1.ReadLine
+            reponse = LecteurRegles.ReadLine
             TabRegles(index) = Val(reponse)
             index += 1
         Loop While index <= 2
-        StreamR1.Close()
+        LecteurRegles.Close()
 
 
         ' These row numbers must match those in each language handler, since both set the same
