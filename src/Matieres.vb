@@ -116,7 +116,7 @@ Public Class Matieres
 
         ' Each material is written as two lines, the name and then its index, for example "Crown"
         ' then "1.523", in the dictionary's enumeration order.
-        Using write = New System.IO.StreamWriter(FichierMat)  'Enregistrer le Dictionnary dans le fichier
+        Using write = New System.IO.StreamWriter(FichierMat)  'Enregistrer le Dictionary dans le fichier
             For Each element In TableauMat
                 write.WriteLine(element.Key)
                 write.WriteLine(element.Value)
